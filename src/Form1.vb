@@ -29,12 +29,12 @@ Partial Public Class Form1
         End With
 
         ' Konfiguration lesen
-        Dim lngTrayIcon As Boolean
-        Dim lngUmlaute As Boolean
-        ReadConfig(lngUmlaute, lngTrayIcon)
+        Dim blnTrayIcon As Boolean
+        Dim blnUmlaute As Boolean
+        ReadConfig(blnUmlaute, blnTrayIcon)
 
         ' TrayIcon sichtbar oder unsichtbar
-        If lngTrayIcon = False Then
+        If blnTrayIcon = False Then
             NotifyIcon1.Visible = True
         Else
             NotifyIcon1.Visible = False
@@ -69,9 +69,9 @@ Partial Public Class Form1
         Dim strTmp As String        'temporärer Ausgabestring
 
         ' Konfiguration lesen
-        Dim lngTrayIcon As Boolean
-        Dim lngUmlaute As Boolean
-        ReadConfig(lngUmlaute, lngTrayIcon)
+        Dim blnTrayIcon As Boolean
+        Dim blnUmlaute As Boolean
+        ReadConfig(blnUmlaute, blnTrayIcon)
 
         'Text in Großbuchstaben konvertieren
         Text = Text.ToUpper()
@@ -94,7 +94,7 @@ Partial Public Class Form1
                 If Not lngElement >= UBound(chrChars) Then
                     ' The CH grouping only happens while the umlaut setting is off. With it on, C
                     ' and H are always spelled separately.
-                    If lngUmlaute = False Then
+                    If blnUmlaute = False Then
                         If CType(chrChars(lngElement + 1), String) = "H" Then
                             strTmp = strTmp & "Charlotte" & vbCrLf
                             'Flag, damit Element übersprungen werden kann
@@ -145,7 +145,7 @@ Partial Public Class Form1
                 ' Samuel. "ASC" gives Anton, Samuel, Cäsar.
                 If Not (lngElement + 2) > UBound(chrChars) Then
                     ' Like CH, the SCH grouping only happens while the umlaut setting is off.
-                    If lngUmlaute = False Then
+                    If blnUmlaute = False Then
                         If CType(chrChars(lngElement + 1), String) = "C" And _
                         CType(chrChars(lngElement + 2), String) = "H" Then
                             strTmp = strTmp & "Schule" & vbCrLf
@@ -279,11 +279,11 @@ Partial Public Class Form1
         ShowInTaskbar = True
         WindowState = FormWindowState.Normal
         ' Konfiguration lesen
-        Dim lngTrayIcon As Boolean
-        Dim lngUmlaute As Boolean
-        ReadConfig(lngUmlaute, lngTrayIcon)
-        ConfigureNew.pUmlaute = lngUmlaute
-        ConfigureNew.pTrayIcon = lngTrayIcon
+        Dim blnTrayIcon As Boolean
+        Dim blnUmlaute As Boolean
+        ReadConfig(blnUmlaute, blnTrayIcon)
+        ConfigureNew.pUmlaute = blnUmlaute
+        ConfigureNew.pTrayIcon = blnTrayIcon
         ConfigureNew.ShowDialog()
         If ConfigureNew.DialogResult = DialogResult.OK Then
             ' Konfiguration schreiben
@@ -296,12 +296,12 @@ Partial Public Class Form1
     ''' that, the tray icon is the way back, through a double-click or Wiederherstellen.
     ''' </summary>
     Private Sub Form1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Dim lngTrayIcon As Boolean
-        Dim lngUmlaute As Boolean
+        Dim blnTrayIcon As Boolean
+        Dim blnUmlaute As Boolean
         ' Konfiguration lesen
-        ReadConfig(lngUmlaute, lngTrayIcon)
+        ReadConfig(blnUmlaute, blnTrayIcon)
         If WindowState = FormWindowState.Minimized Then
-            If lngTrayIcon = False Then
+            If blnTrayIcon = False Then
                 ShowInTaskbar = False
             End If
         End If
@@ -471,11 +471,11 @@ Partial Public Class Form1
         ShowInTaskbar = True
         WindowState = FormWindowState.Normal
         ' Konfiguration lesen
-        Dim lngTrayIcon As Boolean
-        Dim lngUmlaute As Boolean
-        ReadConfig(lngUmlaute, lngTrayIcon)
-        ConfigureNew.pUmlaute = lngUmlaute
-        ConfigureNew.pTrayIcon = lngTrayIcon
+        Dim blnTrayIcon As Boolean
+        Dim blnUmlaute As Boolean
+        ReadConfig(blnUmlaute, blnTrayIcon)
+        ConfigureNew.pUmlaute = blnUmlaute
+        ConfigureNew.pTrayIcon = blnTrayIcon
         ConfigureNew.ShowDialog()
         If ConfigureNew.DialogResult = DialogResult.OK Then
             ' Konfiguration schreiben
