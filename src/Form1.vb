@@ -19,8 +19,7 @@ Partial Public Class Form1
         ProgramName = "MiniSpell"
         ProgramEnd = ProgramName & " beenden"
 
-        ' Chr(13) & Chr(10) splits the text over two label lines.
-        lblEinleitung.Text = "Bitte geben Sie ein zu buchstabierendes" & Chr(13) & Chr(10) & "Wort ein und klicken Sie auf Start"
+        lblEinleitung.Text = "Bitte geben Sie ein zu buchstabierendes" & vbCrLf & "Wort ein und klicken Sie auf Start"
 
         ' Trayicon initialisieren
         With NotifyIcon1
@@ -95,7 +94,7 @@ Partial Public Class Form1
                     ' The CH grouping only happens while the umlaut setting is off. With it on, C
                     ' and H are always spelled separately.
                     If blnUmlaute = False Then
-                        If CType(chrChars(lngElement + 1), String) = "H" Then
+                        If chrChars(lngElement + 1) = "H"c Then
                             strTmp = strTmp & "Charlotte" & vbCrLf
                             'Flag, damit Element übersprungen werden kann
                             lngElement = lngElement + 1
@@ -146,8 +145,8 @@ Partial Public Class Form1
                 If Not (lngElement + 2) > UBound(chrChars) Then
                     ' Like CH, the SCH grouping only happens while the umlaut setting is off.
                     If blnUmlaute = False Then
-                        If CType(chrChars(lngElement + 1), String) = "C" And _
-                        CType(chrChars(lngElement + 2), String) = "H" Then
+                        If chrChars(lngElement + 1) = "C"c And _
+                        chrChars(lngElement + 2) = "H"c Then
                             strTmp = strTmp & "Schule" & vbCrLf
                             ' Skips both the C and the H, so the next pass starts after the SCH.
                             lngElement = lngElement + 2
