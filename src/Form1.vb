@@ -368,8 +368,8 @@ Partial Public Class Form1
         Dim strUmlaute As String
         Dim strTray As String
         Try
-            strUmlaute = GetSetting(ProgramName, "settings", "umlaut", strUmlaute)
-            strTray = GetSetting(ProgramName, "settings", "trayicon", strTray)
+            strUmlaute = GetSetting(ProgramName, "settings", "umlaut", "")
+            strTray = GetSetting(ProgramName, "settings", "trayicon", "")
             If strUmlaute = "1" Then
                 Umlaute = True
             End If
